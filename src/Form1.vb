@@ -207,7 +207,7 @@ Public Class Form1
         ' CurrentVersion throws when the application was not installed through ClickOnce, hence
         ' the fallback text.
         Try
-            strVersionNumber = "Version: 1.0.0." & My.Application.Deployment.CurrentVersion.MinorRevision
+            strVersionNumber = "Version: 1.0.0." & DeploymentMinorRevision()
         Catch ex As Exception
             strVersionNumber = "Version: 1.0.0.X"
         End Try
@@ -216,6 +216,12 @@ Public Class Form1
 
 
     End Sub
+
+    ' Kept apart from Form1_Load: a run-time without My.Application.Deployment fails this method
+    ' when it is called, inside the Try above, instead of failing the whole Load handler.
+    Private Function DeploymentMinorRevision() As Integer
+        Return My.Application.Deployment.CurrentVersion.MinorRevision
+    End Function
 
     Private Sub cmd_RunFTP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_RunFTP.Click
 
