@@ -189,16 +189,16 @@ Public Class TimeAndLocation
     End Function
 
     ''' <summary>
-    ''' Order is lat degrees, lat minutes, long degrees, long minutes; no N/S/E/W letter is written,
-    ''' as the hemisphere is held only in the button captions.
+    ''' Order is lat degrees, lat minutes, long degrees, long minutes, each minutes followed by the
+    ''' hemisphere letter that its button caption shows, e.g. "52°40'N  5°10'W".
     ''' </summary>
     Public Property GetSet_LonLat() As String
         Get
             Dim Text As String = ""
             Text = CStr(nud_LatDegs.Value) & Chr(176)
-            Text = Text & CStr(nud_LatMins.Value) & "'  "
+            Text = Text & CStr(nud_LatMins.Value) & "'" & cmd_NORTHnotSOUTH.Text.Substring(0, 1) & "  "
             Text = Text & CStr(nud_LongDegs.Value) & Chr(176)
-            Text = Text & CStr(nud_LongMins.Value) & ""
+            Text = Text & CStr(nud_LongMins.Value) & "'" & cmd_EASTnotWEST.Text.Substring(0, 1)
             Return Text
         End Get
         Set(ByVal Value As String)

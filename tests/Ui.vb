@@ -80,16 +80,44 @@ Module Ui
                                                                                    End Sub))
     End Sub
 
-    ''' <summary>Queues an answer for the next file dialog: the file name and OK, or Cancel.</summary>
-    Public Sub AnswerFile(ByVal Dialog As FileDialog, ByVal FileName As String)
-        Answers.Enqueue(New KeyValuePair(Of String, Action(Of Form))("FileDialogForm", Sub(f)
-                                                                                       If FileName Is Nothing Then
-                                                                                           f.DialogResult = DialogResult.Cancel
-                                                                                       Else
-                                                                                           Dialog.FileName = FileName
-                                                                                           f.DialogResult = DialogResult.OK
-                                                                                       End If
-                                                                                   End Sub))
+    ''' <summary>
+    ''' Queues an answer for the next file dialog: the file name typed and Open or Save pressed,
+    ''' or Cancel pressed when FileName is Nothing.
+    ''' </summary>
+    Public Sub AnswerFile(ByVal FileName As String)
+        Answers.Enqueue(New KeyValuePair(Of String, Action(Of Form))("DialogForm", Sub(f)
+                                                                                   Dim Controls As IEnumerable(Of Control) = f.Controls.Cast(Of Control)()
+                                                                                   If FileName Is Nothing Then
+                                                                                       Controls.OfType(Of Button)().First(Function(b) b.Text = "Cancel").PerformClick()
+                                                                                   Else
+                                                                                       Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+                                                                                       Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                                                                                   End If
+                                                                               End Sub))
+    End Sub
+
+    ''' <summary>Starts Form1, presses START and loads the image through File > Load From File.</summary>
+    Public Function StartWithFile(ByVal Image() As Byte) As Form1
+        Dim FileName As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllBytes(FileName, Image)
+        Dim Main As Form1 = StartForm1()
+        AnswerFile(FileName)
+        Run(Sub()
+                Main.cmdStart.PerformClick()
+                Main.LoadFromFileToolStripMenuItem.PerformClick()
+            End Sub)
+        Return Main
+    End Function
+
+    ''' <summary>The configuration image that Form1 holds and edits.</summary>
+    Public Function Image(ByVal Main As Form1) As Byte()
+        Dim Settings As NPC_Settings = CType(GetType(Form1).GetField("NPC_Settings", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Main), NPC_Settings)
+        Return CType(Settings.Load_NPC_Config, Byte())
+    End Function
+
+    ''' <summary>Raises a control's event (Click, KeyPress, ...) as user input does.</summary>
+    Public Sub Raise(ByVal Target As Control, ByVal EventName As String, ByVal Args As EventArgs)
+        GetType(Control).GetMethod("On" & EventName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Target, New Object() {Args})
     End Sub
 
     ' Mono draws a message box's text itself, so it is read from the box's string fields.
