@@ -34,6 +34,7 @@ Partial Class TimeAndLocation
         Me.Label4 = New System.Windows.Forms.Label()
         Me.SystemDate = New System.Windows.Forms.DateTimePicker()
         Me.gb_Location = New System.Windows.Forms.GroupBox()
+        Me.cmd_SelectTown = New System.Windows.Forms.Button()
         Me.cmd_EASTnotWEST = New System.Windows.Forms.Button()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.nud_LongMins = New System.Windows.Forms.NumericUpDown()
@@ -168,6 +169,7 @@ Partial Class TimeAndLocation
         '
         'gb_Location
         '
+        Me.gb_Location.Controls.Add(Me.cmd_SelectTown)
         Me.gb_Location.Controls.Add(Me.cmd_EASTnotWEST)
         Me.gb_Location.Controls.Add(Me.Label5)
         Me.gb_Location.Controls.Add(Me.nud_LongMins)
@@ -186,6 +188,15 @@ Partial Class TimeAndLocation
         Me.gb_Location.TabIndex = 13
         Me.gb_Location.TabStop = False
         Me.gb_Location.Text = "Location"
+        '
+        'cmd_SelectTown
+        '
+        Me.cmd_SelectTown.Location = New System.Drawing.Point(183, 65)
+        Me.cmd_SelectTown.Name = "cmd_SelectTown"
+        Me.cmd_SelectTown.Size = New System.Drawing.Size(67, 23)
+        Me.cmd_SelectTown.TabIndex = 12
+        Me.cmd_SelectTown.Text = "Town..."
+        Me.cmd_SelectTown.UseVisualStyleBackColor = True
         '
         'cmd_EASTnotWEST
         '
@@ -327,6 +338,7 @@ Partial Class TimeAndLocation
 
     End Sub
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents cmd_SelectTown As System.Windows.Forms.Button
     Friend WithEvents OK_Button As System.Windows.Forms.Button
     Friend WithEvents Cancel_Button As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label

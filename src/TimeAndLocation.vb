@@ -257,6 +257,14 @@ Public Class TimeAndLocation
         End If
     End Sub
 
+    Private Sub cmd_SelectTown_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd_SelectTown.Click
+        Dim TownDialog As New TimeAndLocationSettings
+        ' The chosen town's coordinates are shown in lbl_LongLat in the form GetSet_LonLat reads.
+        If TownDialog.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso TownDialog.cb_Town.SelectedIndex >= 0 Then
+            GetSet_LonLat = TownDialog.lbl_LongLat.Text
+        End If
+    End Sub
+
     Private Sub TimeAndLocation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim dateNow As New DateTime(1800, 1, 1)
