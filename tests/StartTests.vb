@@ -7,11 +7,20 @@ Public Class StartTests
                    Assert.True(Main.SplashScreen.Visible)
                    Assert.Equal("IP Address - " & TimeClock.My.MySettings.Default.IP_Address, Main.Text)
                    Assert.Equal("Version: 1.0.0.X", Main.lbl_SoftwareVersion.Text)
+                   Assert.True(IO.Directory.Exists(TimeClock.My.MySettings.Default.DataStoreLocation))
+                   Assert.EndsWith("Zendarex", TimeClock.My.MySettings.Default.DataStoreLocation)
                    Main.cmdStart.PerformClick()
                    Assert.True(Main.SplashScreen.IsDisposed)
                    Assert.Equal({"General Settings", "Schedule Events"}, Main.TabControl1.TabPages.Cast(Of TabPage).Select(Function(p) p.Text).ToArray())
                    Assert.False(Main.TabControl1.Enabled)
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Exit_ClosesTheMainWindow()
+        Dim Main As Form1 = Ui.StartForm1()
+        Ui.Run(Sub() Main.ExitToolStripMenuItem.PerformClick())
+        Assert.True(Ui.Run(Function() Main.IsDisposed))
     End Sub
 
 End Class
