@@ -30,11 +30,7 @@ Public Class FileMenuTests
     <Fact>
     Public Sub SaveToFile_WritesTheEditedImageAndCancelWritesNothing()
         Dim Main As Form1 = Ui.StartWithDemo()
-        Ui.Answer(Of TextInput_Dialog)(Sub(Dialog)
-                                           Dialog.GetSet_InputString = "SAVED"
-                                           Dialog.OK_Button.PerformClick()
-                                       End Sub)
-        Ui.Run(Sub() Main.cmd_ChangeHostName.PerformClick())
+        Ui.ChangeHostName(Main, "SAVED")
 
         Dim Target As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".dat")
         Ui.AnswerFile(Nothing)

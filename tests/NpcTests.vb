@@ -101,11 +101,7 @@ Public Class NpcTransferTests
         Npc.Start()
         File.WriteAllText(Path.Combine(Npc.Folder, "boot"), "boot")
         Dim Main As Form1 = StartAndGetData()
-        Ui.Answer(Of TextInput_Dialog)(Sub(Dialog)
-                                           Dialog.GetSet_InputString = "WRITTEN"
-                                           Dialog.OK_Button.PerformClick()
-                                       End Sub)
-        Ui.Run(Sub() Main.cmd_ChangeHostName.PerformClick())
+        Ui.ChangeHostName(Main, "WRITTEN")
         Assert.True(Ui.Run(Function() Main.cmd_WriteDataToNPC.Enabled))
         Ui.Run(Sub() Main.cmd_WriteDataToNPC.PerformClick())
 

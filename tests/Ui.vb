@@ -109,6 +109,15 @@ Module Ui
         Return Main
     End Function
 
+    ''' <summary>Edits the image as a user does: host name Change, a new name and OK.</summary>
+    Public Sub ChangeHostName(ByVal Main As Form1, ByVal HostName As String)
+        Answer(Of TextInput_Dialog)(Sub(Dialog)
+                                        Dialog.GetSet_InputString = HostName
+                                        Dialog.OK_Button.PerformClick()
+                                    End Sub)
+        Run(Sub() Main.cmd_ChangeHostName.PerformClick())
+    End Sub
+
     ''' <summary>The configuration image that Form1 holds and edits.</summary>
     Public Function Image(ByVal Main As Form1) As Byte()
         Dim Settings As NPC_Settings = CType(GetType(Form1).GetField("NPC_Settings", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Main), NPC_Settings)
