@@ -1,5 +1,3 @@
-Imports System.IO
-
 Public Class FileMenuTests
 
     Private Shared Function ImageWithHostName(ByVal HostName As String) As Byte()

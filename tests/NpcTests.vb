@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Runs the NPC stand-in over a fresh device folder and puts the ftp stand-in first on PATH, as
 ''' start.sh does.

@@ -1,5 +1,3 @@
-Imports System.Threading
-
 ' Every test drives the one default instance of Form1, so they run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 

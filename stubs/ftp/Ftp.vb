@@ -2,9 +2,6 @@
 ' as `ftp -s:<script>`. It runs the script's lines in order: lcd "<folder>", open <host> [port],
 ' the user name (and a password after a 331 reply), get, put, del and bye. Transfers are real FTP
 ' over TCP, binary and passive.
-Imports System.IO
-Imports System.Net.Sockets
-Imports System.Text
 
 Module Ftp
 

@@ -2,11 +2,6 @@
 ' USER nsi is logged in at once; RETR, STOR and DELE act on files in the folder; TYPE, PASV, PWD,
 ' SYST and QUIT get the usual replies; anything else gets 502. No other device logic (no reboot).
 ' Usage: npc [port] [folder]   (port 21 and the current folder by default)
-Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Text
-Imports System.Threading
 
 Module Npc
 
