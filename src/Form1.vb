@@ -250,9 +250,9 @@ Public Class Form1
 
         Dim strAPP_Start As String = "ftp -s:""" & strFileLocation & "\FTP_Write.scr"""
 
-        ' Shell starts ftp and returns at once without waiting for it to exit. The pause below is
-        ' the only delay before True is returned.
-        Dim myProcess As Object = Shell(strAPP_Start, AppWinStyle.Hide)
+        ' Shell waits until ftp has ended (30 seconds at most), so the upload is over before the
+        ' caller resets the NPC.
+        Dim myProcess As Object = Shell(strAPP_Start, AppWinStyle.Hide, True, 30000)
 
         System.Threading.Thread.Sleep(1000)
 
@@ -279,12 +279,12 @@ Public Class Form1
 
         Dim strAPP_Start As String = "ftp -s:""" & strDataPath & "\FTP_Read.scr"""
 
-        Dim myProcess As Object = Shell(strAPP_Start, AppWinStyle.Hide)
+        ' Shell waits until ftp has ended (30 seconds at most), so the file found below is complete.
+        Dim myProcess As Object = Shell(strAPP_Start, AppWinStyle.Hide, True, 30000)
 
         System.Threading.Thread.Sleep(1000)
 
-        ' Success is judged only by the file existing after the one-second pause. A download that
-        ' takes longer is reported as a failure.
+        ' Success is judged by the file existing once ftp has ended.
         If (File.Exists(strFileToRetrieve)) Then
             If Not bolSupressMessages Then MessageBox.Show("Data retrieve from NPC successful.", "Zendarex Systems Ltd.", MessageBoxButtons.OK)
         Else
@@ -435,8 +435,7 @@ Public Class Form1
         File.WriteAllBytes(strFileToStoreOn, DemoBin)
 
         bolResult = PutFTP_Server(My.Settings.IP_Address, "FTP_Write.dat", My.Settings.DataStoreLocation, True)
-        ' The reset runs right after the upload call. PutFTP_Server does not wait for ftp to
-        ' finish.
+        ' The reset runs once the upload's ftp has ended.
         bolResult = ResetNPC(My.Settings.IP_Address)
         cmd_WriteDataToNPC.Enabled = False
 

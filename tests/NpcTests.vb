@@ -30,6 +30,17 @@ Public Class NpcStandIn
         Server = Nothing
     End Sub
 
+    ''' <summary>Runs the action over a slow link: tests/slow-link/ftp starts each get and put three seconds late.</summary>
+    Public Sub OverSlowLink(ByVal Action As Action)
+        Dim Fast As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Path.Combine(Root, "tests", "slow-link") & ":" & Fast)
+        Try
+            Action()
+        Finally
+            Environment.SetEnvironmentVariable("PATH", Fast)
+        End Try
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         [Stop]()
         Directory.Delete(Folder, True)
@@ -77,9 +88,10 @@ Public Class NpcTransferTests
     End Sub
 
     <Fact>
-    Public Sub GetData_LoadsTheNpcImageAndWarnsWhenTheNpcIsDown()
+    Public Sub GetData_LoadsTheNpcImageOverASlowLinkAndWarnsWhenTheNpcIsDown()
         Npc.Start()
-        Dim Main As Form1 = StartAndGetData()
+        Dim Main As Form1 = Nothing
+        Npc.OverSlowLink(Sub() Main = StartAndGetData())
         Npc.Stop()
         Assert.Contains("Data retrieve from NPC successful.", Ui.Messages.Single())
         Ui.Run(Sub()
@@ -95,21 +107,18 @@ Public Class NpcTransferTests
     End Sub
 
     <Fact>
-    Public Sub WriteData_UploadsTheEditedImageAndDeletesBoot()
+    Public Sub WriteData_UploadsTheEditedImageOverASlowLinkBeforeDeletingBoot()
         Npc.Start()
         File.WriteAllText(Path.Combine(Npc.Folder, "boot"), "boot")
         Dim Main As Form1 = StartAndGetData()
         Ui.ChangeHostName(Main, "WRITTEN")
         Assert.True(Ui.Run(Function() Main.cmd_WriteDataToNPC.Enabled))
-        Ui.Run(Sub() Main.cmd_WriteDataToNPC.PerformClick())
+        ' The upload is done by the time Write returns, though the link holds it up.
+        Npc.OverSlowLink(Sub() Ui.Run(Sub() Main.cmd_WriteDataToNPC.PerformClick()))
 
         Dim Expected() As Byte = CType(DeviceImage.Clone(), Byte())
         Text.Encoding.ASCII.GetBytes("WRITTEN     ").CopyTo(Expected, 24)
         Dim Written As String = Path.Combine(Npc.Folder, "FTP_Write.dat")
-        Dim Deadline As Date = Date.Now.AddSeconds(5)
-        While (Not File.Exists(Written) OrElse File.Exists(Path.Combine(Npc.Folder, "boot"))) AndAlso Date.Now < Deadline
-            Threading.Thread.Sleep(100)
-        End While
         Npc.Stop()
         Assert.Equal(Expected, File.ReadAllBytes(Written))
         Assert.False(File.Exists(Path.Combine(Npc.Folder, "boot")))
