@@ -215,14 +215,15 @@ Public Class OutputType_Dialog
     End Sub
 
     ''' <summary>
-    ''' One handler serves all four sun triggers and shows the direction from the current sign of
-    ''' Seconds.
+    ''' One handler serves all four sun triggers. It shows the direction from the sign of Seconds
+    ''' while the dialog loads, and keeps Before once chosen, since the spin boxes make Seconds
+    ''' unsigned.
     ''' </summary>
     Private Sub rb_Dawn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb_Dawn.CheckedChanged, rb_Sunrise.CheckedChanged, rb_Sunset.CheckedChanged, rb_Dark.CheckedChanged
 
         If sender.checked = True Then
             pan_BeforeAfter.Visible = True
-            If EventSettings.Seconds < 0 Then
+            If EventSettings.Seconds < 0 OrElse rb_Before.Checked Then
                 rb_Before.Checked = True
             Else
                 rb_After.Checked = True

@@ -33,6 +33,16 @@ Public Class ScheduleEventTests
         Assert.Equal(New Byte() {&HFF, &HFF, &HF5, &H74}, Image.Skip(Event1 + 4).Take(4).ToArray())
         Assert.Equal(New Byte() {1, 3, 20, 7, 4}, {Image(Event1 + 12), Image(Event1 + 13), Image(Event1 + 14), Image(Event1 + 25), Image(Event1 + 26)})
 
+        ' Another sun trigger keeps the offset before it.
+        Ui.Answer(Of OutputType_Dialog)(Sub(Dialog)
+                                            Dialog.rb_Dark.Checked = True
+                                            Dialog.OK_Button.PerformClick()
+                                        End Sub)
+        Ui.Run(Sub() Ui.Raise(Row.EventType, "Click", EventArgs.Empty))
+        Assert.Equal("Before Dark", Ui.Run(Function() Row.EventType.Text))
+        Image = Ui.Image(Main)
+        Assert.Equal(New Byte() {&HFF, &HFF, &HF5, &H74, 4}, {Image(Event1 + 4), Image(Event1 + 5), Image(Event1 + 6), Image(Event1 + 7), Image(Event1 + 13)})
+
         Ui.Run(Sub() Row.Enable.Checked = False)
         Assert.Equal(2, Ui.Image(Main)(Event1 + 12))
     End Sub
