@@ -446,7 +446,8 @@ Public Class Form1
         Dim file1 As Byte()
         Dim file2 As Byte()
         Dim md5 As New System.Security.Cryptography.MD5CryptoServiceProvider()
-        Dim enc As New System.Text.ASCIIEncoding()
+        ' Latin-1 maps each byte to one character and back, so no byte is lost as '?'.
+        Dim enc As System.Text.Encoding = System.Text.Encoding.GetEncoding(28591)
 
         ' A missing path throws before either file is opened.
         If Not System.IO.File.Exists(FileFullPath1) Then
@@ -459,7 +460,7 @@ Public Class Form1
         Try
 
             Dim filestream As New System.IO.FileStream(FileFullPath1, System.IO.FileMode.Open)
-            Dim streamreader As New System.IO.StreamReader(filestream)
+            Dim streamreader As New System.IO.StreamReader(filestream, enc, False)
 
             'Read bytes from file
             file1 = enc.GetBytes(streamreader.ReadToEnd())
@@ -469,7 +470,7 @@ Public Class Form1
             filestream.Close()
 
             filestream = New System.IO.FileStream(FileFullPath2, System.IO.FileMode.Open)
-            streamreader = New System.IO.StreamReader(filestream)
+            streamreader = New System.IO.StreamReader(filestream, enc, False)
             file2 = enc.GetBytes(streamreader.ReadToEnd())
 
             Dim md5hash2 As String = enc.GetString(md5.ComputeHash(file2))

@@ -40,3 +40,21 @@ Public Class FileMenuTests
     End Sub
 
 End Class
+
+Public Class CompareFilesTests
+
+    <Fact>
+    Public Sub CompareFiles_TellsApartFilesThatDifferOnlyInBytesAbove127()
+        Dim Main As Form1 = Ui.StartForm1()
+        Dim First As String = Path.GetTempFileName()
+        Dim Same As String = Path.GetTempFileName()
+        Dim Other As String = Path.GetTempFileName()
+        File.WriteAllBytes(First, New Byte() {65, 200, 66})
+        File.WriteAllBytes(Same, New Byte() {65, 200, 66})
+        File.WriteAllBytes(Other, New Byte() {65, 201, 66})
+
+        Assert.True(Ui.Run(Function() Main.CompareFiles(First, Same)))
+        Assert.False(Ui.Run(Function() Main.CompareFiles(First, Other)))
+    End Sub
+
+End Class
