@@ -90,6 +90,8 @@ Public Class TimeAndLocationSettings
 
     Private Sub cb_Town_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb_Town.SelectedIndexChanged
         Dim index As Short = cb_Town.SelectedIndex
+        ' A cleared town list raises this with no town chosen.
+        If index < 0 Then Exit Sub
         Dim x As Short
         Dim town As String = cb_Town.Items(index)
         Dim Country As String = cb_Country.Text
