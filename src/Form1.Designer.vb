@@ -132,11 +132,11 @@ Partial Class Form1
         '
         'OpenFileDialog1
         '
-        Me.OpenFileDialog1.Filter = """NPC File|*.dat|All files|*.*"""
+        Me.OpenFileDialog1.Filter = "NPC File|*.dat|All files|*.*"
         '
         'SaveFileDialog1
         '
-        Me.SaveFileDialog1.Filter = """NPC File|*.dat|All files|*.*"""
+        Me.SaveFileDialog1.Filter = "NPC File|*.dat|All files|*.*"
         '
         'pan_Events
         '

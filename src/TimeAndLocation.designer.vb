@@ -297,7 +297,7 @@ Partial Class TimeAndLocation
         'nud_LatDegs
         '
         Me.nud_LatDegs.Location = New System.Drawing.Point(6, 38)
-        Me.nud_LatDegs.Maximum = New Decimal(New Integer() {179, 0, 0, 0})
+        Me.nud_LatDegs.Maximum = New Decimal(New Integer() {90, 0, 0, 0})
         Me.nud_LatDegs.Name = "nud_LatDegs"
         Me.nud_LatDegs.Size = New System.Drawing.Size(46, 20)
         Me.nud_LatDegs.TabIndex = 0

@@ -213,8 +213,8 @@ Public Class TimeAndLocation
             ' get degrees and minutes 
             Dim Text_array() As String = Text.Split(chars, StringSplitOptions.RemoveEmptyEntries)
 
-            ' Non-numeric parts, or values above the designer maximums (179 degrees, 59 minutes),
-            ' make these assignments throw.
+            ' Non-numeric parts, or values above the designer maximums (90 degrees of latitude,
+            ' 179 of longitude, 59 minutes), make these assignments throw.
             nud_LatDegs.Value = CType(Text_array(0), Decimal)
             nud_LatMins.Value = CType(Text_array(1), Decimal)
 
