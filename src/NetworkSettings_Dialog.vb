@@ -58,6 +58,7 @@ Public Class NetworkSettings_Dialog
             ' unchanged.
             lbl_HardCodeIP_Address.Text = c.GetSet_IP_Address
         End If
+        c.Dispose()
     End Sub
 
     Private Sub cmd_ChangeMask_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_ChangeMask.Click
@@ -68,5 +69,6 @@ Public Class NetworkSettings_Dialog
         If d_result = Windows.Forms.DialogResult.OK Then
             lbl_HardCodedIP_Mask.Text = c.GetSet_IP_Address
         End If
+        c.Dispose()
     End Sub
 End Class

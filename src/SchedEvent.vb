@@ -246,6 +246,7 @@ Public Class SchedEvent
 
             RaiseEvent event_SettingsChanged(Me)
         End If
+        DSettings.Dispose()
     End Sub
 
     Public Event event_SettingsChanged(ByVal sender As Object)
@@ -280,19 +281,19 @@ Public Class SchedEvent
 
     Private Sub SchedEvent_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
         Dim x As Integer
-        ' MousePosition is in screen coordinates; clicks on the row background pick the tab of the
-        ' column they fall in, matching the label click handlers.
-        x = Control.MousePosition.X
+        ' MousePosition is in screen coordinates and is turned into this row's; clicks on the row
+        ' background pick the tab of the column they fall in, matching the label click handlers.
+        x = PointToClient(Control.MousePosition).X
 
-        If x < Me.EventType.Location.X + PointToClient(Me.Location).X Then
+        If x < Me.EventType.Location.X Then
             ShowOutputTypeDialog(0)
-        ElseIf x < Me.Time.Location.X + PointToClient(Me.Location).X Then
+        ElseIf x < Me.Time.Location.X Then
             ShowOutputTypeDialog(1)
-        ElseIf x < Me.Sunday.Location.X + PointToClient(Me.Location).X Then
+        ElseIf x < Me.Sunday.Location.X Then
             ShowOutputTypeDialog(2)
-        ElseIf x < Me.Action.Location.X + PointToClient(Me.Location).X Then
+        ElseIf x < Me.Action.Location.X Then
             ShowOutputTypeDialog(3)
-        ElseIf x < Me.ShowAll.Location.X + PointToClient(Me.Location).X Then
+        ElseIf x < Me.ShowAll.Location.X Then
             ShowOutputTypeDialog(4)
         Else
             ShowOutputTypeDialog(5)
