@@ -158,9 +158,9 @@ Public Class Form1
         Dim i As Long
         Dim Byte2Hex1, Byte2Hex2, HexStr, Temp As String
         Dim StartPos As Long = 0
-        ' The loop runs over the length of the first file. A shorter second file makes f2(i)
-        ' throw, and bytes past the end of the first file are not compared.
-        For i = StartPos To f1.Length - 1
+        ' The loop runs over the length of the shorter file; a difference in length is listed
+        ' after it.
+        For i = StartPos To Math.Min(f1.Length, f2.Length) - 1
             Byte2Hex1 = f1(i).ToString("X2")
             Byte2Hex2 = f2(i).ToString("X2")
             If Byte2Hex1 <> Byte2Hex2 Then
@@ -171,6 +171,7 @@ Public Class Form1
             End If
             If i > 19 Then ChkSum += Convert.ToInt32(Byte2Hex1, 16)
         Next
+        If f1.Length <> f2.Length Then tb_Diff1.Text += "Length  " & f1.Length & "  -  " & f2.Length & vbCrLf
 
     End Sub
 
@@ -338,7 +339,9 @@ Public Class Form1
         End If
 
         NPC_Settings.Load_NPC_Config = DemoBin
-
+        ' A loaded config ends demo mode, so a file loaded after the demo can be written to the
+        ' device; Load Demo sets it again afterwards.
+        bolDemoMode = False
 
         Dim loc As Point
         loc = New Point()
@@ -566,8 +569,6 @@ Public Class Form1
 
         End If
 
-        ' bolDemoMode is left as it was, so a file loaded after the demo still cannot be written
-        ' to the device.
         Call LoadFromFile(strFilePath)
         TabControl1.Enabled = True
 

@@ -102,9 +102,10 @@ Public Class NPC_Settings
         End Get
         Set(ByVal vNetwork_HardIP As String)
             ' Writes one byte per part starting at 60. With fewer than four parts the remaining
-            ' bytes keep their old values, and a part outside 0..255 throws from Convert.ToByte.
+            ' bytes keep their old values, parts after the fourth are ignored, and a part outside
+            ' 0..255 throws from Convert.ToByte.
             Dim IPArray() As String = vNetwork_HardIP.Split(".")
-            For i As Integer = 0 To IPArray.Length - 1
+            For i As Integer = 0 To Math.Min(IPArray.Length, 4) - 1
                 arrDataBytes(60 + i) = Convert.ToByte(IPArray(i))
             Next
         End Set
@@ -120,9 +121,10 @@ Public Class NPC_Settings
         End Get
         Set(ByVal vIPMask As String)
             ' Writes one byte per part starting at 92. With fewer than four parts the remaining
-            ' bytes keep their old values, and a part outside 0..255 throws.
+            ' bytes keep their old values, parts after the fourth are ignored, and a part outside
+            ' 0..255 throws.
             Dim IPArray() As String = vIPMask.Split(".")
-            For i As Integer = 0 To IPArray.Length - 1
+            For i As Integer = 0 To Math.Min(IPArray.Length, 4) - 1
                 arrDataBytes(92 + i) = Convert.ToByte(IPArray(i))
             Next
         End Set
