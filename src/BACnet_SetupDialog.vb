@@ -33,21 +33,13 @@ Public Class BACnet_SetupDialog
 
   Private Sub BACnet_SetupDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-    Dim temp16 As Int16
-    Dim temp32 As Int32
-    Dim temp8 As Short
-
-    temp16 = NPC_Settings.GetSet_BACnet_Type
     ' Settings store list indexes in Items order, so reordering the items changes their meaning;
     ' an out-of-range index throws.
-    cb_BACnetType.SelectedIndex = temp16
-    temp32 = NPC_Settings.GetSet_BACnet_ID
+    cb_BACnetType.SelectedIndex = NPC_Settings.GetSet_BACnet_Type
     ' Values outside Minimum..Maximum (ID 0–999999, priority 1–16) throw.
-    nud_BACnetID.Value = temp32
-    temp16 = NPC_Settings.GetSet_BACnet_Priority
-    nud_BACnet_Priority.Value = temp16
-    temp8 = NPC_Settings.GetSet_BACnet_LearnAs
-    cb_BACnetLearnAs.SelectedIndex = temp8
+    nud_BACnetID.Value = NPC_Settings.GetSet_BACnet_ID
+    nud_BACnet_Priority.Value = NPC_Settings.GetSet_BACnet_Priority
+    cb_BACnetLearnAs.SelectedIndex = NPC_Settings.GetSet_BACnet_LearnAs
 
   End Sub
 

@@ -75,7 +75,7 @@ Public Class Form1
     Private Sub SendCommand(ByVal command As String)
         command += Environment.NewLine
         Dim cmd() As Byte = System.Text.Encoding.ASCII.GetBytes(command.ToCharArray())
-        Dim retVal As Integer = ClientSocket.Send(cmd, cmd.Length, 0)
+        ClientSocket.Send(cmd, cmd.Length, 0)
         ReadResponse()
     End Sub
 
@@ -253,7 +253,7 @@ Public Class Form1
 
         ' Shell waits until ftp has ended (30 seconds at most), so the upload is over before the
         ' caller resets the NPC.
-        Dim myProcess As Object = Shell(strAPP_Start, AppWinStyle.Hide, True, 30000)
+        Shell(strAPP_Start, AppWinStyle.Hide, True, 30000)
 
         System.Threading.Thread.Sleep(1000)
 
@@ -281,7 +281,7 @@ Public Class Form1
         Dim strAPP_Start As String = "ftp -s:""" & strDataPath & "\FTP_Read.scr"""
 
         ' Shell waits until ftp has ended (30 seconds at most), so the file found below is complete.
-        Dim myProcess As Object = Shell(strAPP_Start, AppWinStyle.Hide, True, 30000)
+        Shell(strAPP_Start, AppWinStyle.Hide, True, 30000)
 
         System.Threading.Thread.Sleep(1000)
 
@@ -315,7 +315,7 @@ Public Class Form1
 
         Dim strAPP_Start As String = "ftp -s:""" & strDataPath & "\FTP_DelBoot.scr"""
 
-        Dim myProcess As Object = Shell(strAPP_Start, AppWinStyle.Hide)
+        Shell(strAPP_Start, AppWinStyle.Hide)
         System.Threading.Thread.Sleep(1000)
 
         Return True
@@ -328,7 +328,6 @@ Public Class Form1
 
         '***** Read the data from the preloaded file ************************************
         Dim Event_Number As Short
-        Dim Demo_Str As String = ""
         Dim DemoBin() As Byte = System.IO.File.ReadAllBytes(strFilePath)
 
         ' Only a file of exactly 37312 bytes is accepted. Anything else leaves the current
@@ -418,7 +417,6 @@ Public Class Form1
     Private Sub cmd_WriteDataToNPC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_WriteDataToNPC.Click
         Dim strFileToStoreOn As String
         Dim DemoBin() As Byte = NPC_Settings.Load_NPC_Config
-        Dim bolResult As Boolean
         Try
             ' A Nothing buffer throws on Length and lands in the Catch below, so both cases end
             ' with a warning and no upload.
@@ -437,9 +435,9 @@ Public Class Form1
         strFileToStoreOn = My.Settings.DataStoreLocation & "\" & "FTP_Write" & ".dat"
         File.WriteAllBytes(strFileToStoreOn, DemoBin)
 
-        bolResult = PutFTP_Server(My.Settings.IP_Address, "FTP_Write.dat", My.Settings.DataStoreLocation, True)
+        PutFTP_Server(My.Settings.IP_Address, "FTP_Write.dat", My.Settings.DataStoreLocation, True)
         ' The reset runs once the upload's ftp has ended.
-        bolResult = ResetNPC(My.Settings.IP_Address)
+        ResetNPC(My.Settings.IP_Address)
         cmd_WriteDataToNPC.Enabled = False
 
     End Sub
@@ -527,16 +525,16 @@ Public Class Form1
 
         ' Each unit's whole count is taken off before the next smaller unit. For example, 694861
         ' seconds gives 1 week, 1 day, 1 hour, 1 minute and 1 second, shown as "1:1:1:1:1".
-        lngWeeks = CLng(intSeconds \ 604800)
+        lngWeeks = intSeconds \ 604800
         intSeconds = intSeconds - lngWeeks * 604800
 
-        lngDays = CLng(intSeconds \ 86400)
+        lngDays = intSeconds \ 86400
         intSeconds = intSeconds - lngDays * 86400
 
-        lngHours = CLng(intSeconds \ 3600)
+        lngHours = intSeconds \ 3600
         intSeconds = intSeconds - lngHours * 3600
 
-        lngMinutes = CLng(intSeconds \ 60)
+        lngMinutes = intSeconds \ 60
         intSeconds = intSeconds - lngMinutes * 60
 
         strTemp = lngWeeks & ":" & lngDays & ":" & lngHours & ":" & lngMinutes & ":" & intSeconds

@@ -40,11 +40,9 @@ Public Class NPC_Settings
     Public Property GetSet_HostName() As String
         Get
             Dim strHostName1 As String = ""
-            Dim strNumber As String
             ' The host name is a fixed 12-byte field at 24..35, and trailing padding spaces are
             ' returned as part of the name.
             For i As Short = 24 To 35
-                strNumber = arrDataBytes(i)
                 strHostName1 = strHostName1 & Convert.ToChar(arrDataBytes(i))
             Next
             Return strHostName1
@@ -231,7 +229,6 @@ Public Class NPC_Settings
             ' follow: wday 8, hrs 9, mins 10, etype 11, flag 12, ttype 13, daymask 14, todevice
             ' 15, toport 16, nextix 17, len 24, and data bytes from 25.
             SchedNumber = CheckEventNumber(SchedNumber)
-            Dim strtempData = ""
             Dim SchedEvent As New structSchedEvent
             With SchedEvent
 
@@ -667,10 +664,7 @@ Public Class NPC_Settings
     Public Property GetSet_Location_DaylightSaving() As Integer
 
         Get
-            Dim tempstring As String = arrDataBytes(72).ToString("X2")
-            Dim mynumber As Integer = Convert.ToInt16(tempstring, 16)
-            mynumber = arrDataBytes(72)
-            Return mynumber
+            Return arrDataBytes(72)
         End Get
         Set(ByVal value As Integer)
             ' Single byte; a value outside 0..255 throws OverflowException on the implicit

@@ -168,7 +168,6 @@ Public Class OutputType_Dialog
         EventSettings.Mins = Convert.ToInt16(nud_Mins.Value)
         ' Hrs is not read from nud_Hours here. It holds whatever nud_Hours_ValueChanged last
         ' stored.
-        EventSettings.Hrs = EventSettings.Hrs
         EventSettings.Seconds = (EventSettings.Mins * 60) + (EventSettings.Hrs * 60 * 60)
         ' Only sun-based triggers are negated. A local-time event always keeps a positive Seconds.
         If rb_Before.Checked = True And EventSettings.ttype <> 0 Then EventSettings.Seconds = -EventSettings.Seconds
@@ -239,11 +238,9 @@ Public Class OutputType_Dialog
     Private Sub TabControl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl.SelectedIndexChanged
 
         If TabControl.SelectedIndex = 1 Then
-            Dim x As Panel = pan_BeforeAfter
-            tp_EventType.Controls.Add(x)
+            tp_EventType.Controls.Add(pan_BeforeAfter)
         ElseIf TabControl.SelectedIndex = 2 Then
-            Dim x As Panel = pan_BeforeAfter
-            tp_Time.Controls.Add(x)
+            tp_Time.Controls.Add(pan_BeforeAfter)
         End If
 
     End Sub

@@ -150,7 +150,7 @@ Public Class TimeAndLocation
             ' An index of -1 throws inside the Try, so an empty selection returns "Error".
             Dim SelectedIndex As Integer = cb_TimeZone.SelectedIndex
 
-            txt = CStr(cb_TimeZone.Items(SelectedIndex).ToString)
+            txt = cb_TimeZone.Items(SelectedIndex).ToString
 
         Catch ex As Exception
 
@@ -168,8 +168,7 @@ Public Class TimeAndLocation
     ''' </summary>
     Public Property GetSet_DayLightSaving() As Integer
         Get
-            Dim txt As String = CStr(cb_DaylightSaving.SelectedIndex)
-            Return CType(txt, Integer)
+            Return cb_DaylightSaving.SelectedIndex
         End Get
         Set(ByVal Value As Integer)
             ' Values outside -1 to 3 make the ComboBox throw ArgumentOutOfRangeException.
