@@ -119,13 +119,13 @@ Public Class Form1
     End Function
 
     Private Sub tb_FileName1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_FileName1.Click
-        Dim strFileName As DialogResult
+        Dim DialogBoxResult As DialogResult
 
         'Cause the Open dialog box to be displayed using the ShowDialog method.
 
-        strFileName = OpenFileDialog1.ShowDialog()
+        DialogBoxResult = OpenFileDialog1.ShowDialog()
 
-        If strFileName <> Windows.Forms.DialogResult.OK Then
+        If DialogBoxResult <> Windows.Forms.DialogResult.OK Then
         Else
             tb_FileName1.Text = OpenFileDialog1.FileName
 
@@ -133,13 +133,13 @@ Public Class Form1
     End Sub
 
     Private Sub tb_FileName2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_FileName2.Click
-        Dim strFileName As DialogResult
+        Dim DialogBoxResult As DialogResult
 
         'Cause the Open dialog box to be displayed using the ShowDialog method.
 
-        strFileName = OpenFileDialog1.ShowDialog()
+        DialogBoxResult = OpenFileDialog1.ShowDialog()
 
-        If strFileName <> Windows.Forms.DialogResult.OK Then
+        If DialogBoxResult <> Windows.Forms.DialogResult.OK Then
         Else
             tb_FileName2.Text = OpenFileDialog1.FileName
 
@@ -328,16 +328,16 @@ Public Class Form1
 
         '***** Read the data from the preloaded file ************************************
         Dim Event_Number As Short
-        Dim DemoBin() As Byte = System.IO.File.ReadAllBytes(strFilePath)
+        Dim ConfigBin() As Byte = System.IO.File.ReadAllBytes(strFilePath)
 
         ' Only a file of exactly 37312 bytes is accepted. Anything else leaves the current
         ' settings and display untouched.
-        If Not DemoBin.Length = 37312 Then
+        If Not ConfigBin.Length = 37312 Then
             MessageBox.Show("Warning, the file you opened is not a NPC config file, please select another file and try again.", "Zendarex Systems Ltd.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
 
-        NPC_Settings.Load_NPC_Config = DemoBin
+        NPC_Settings.Load_NPC_Config = ConfigBin
         ' A loaded config ends demo mode, so a file loaded after the demo can be written to the
         ' device; Load Demo sets it again afterwards.
         bolDemoMode = False
@@ -416,11 +416,11 @@ Public Class Form1
 
     Private Sub cmd_WriteDataToNPC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_WriteDataToNPC.Click
         Dim strFileToStoreOn As String
-        Dim DemoBin() As Byte = NPC_Settings.Load_NPC_Config
+        Dim ConfigBin() As Byte = NPC_Settings.Load_NPC_Config
         Try
             ' A Nothing buffer throws on Length and lands in the Catch below, so both cases end
             ' with a warning and no upload.
-            If Not DemoBin.Length = 37312 Then
+            If Not ConfigBin.Length = 37312 Then
                 MessageBox.Show("Warning, No data to store", "Zendarex Systems Ltd.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
@@ -433,7 +433,7 @@ Public Class Form1
 
         ' PutFTP_Server looks for FTP_Write.dat in this same folder, so the two names must match.
         strFileToStoreOn = My.Settings.DataStoreLocation & "\" & "FTP_Write" & ".dat"
-        File.WriteAllBytes(strFileToStoreOn, DemoBin)
+        File.WriteAllBytes(strFileToStoreOn, ConfigBin)
 
         PutFTP_Server(My.Settings.IP_Address, "FTP_Write.dat", My.Settings.DataStoreLocation, True)
         ' The reset runs once the upload's ftp has ended.

@@ -49,26 +49,26 @@ Public Class NetworkSettings_Dialog
     End Property
 
     Private Sub cmd_ChangeIP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_ChangeIP.Click
-        Dim c As New Input_IP_Address
-        c.GetSet_IP_Address = lbl_HardCodeIP_Address.Text
-        c.Text = "Input Hard Coded IP Address"
-        Dim d_result As DialogResult = c.ShowDialog
+        Dim frm_InputIPAddress As New Input_IP_Address
+        frm_InputIPAddress.GetSet_IP_Address = lbl_HardCodeIP_Address.Text
+        frm_InputIPAddress.Text = "Input Hard Coded IP Address"
+        Dim d_result As DialogResult = frm_InputIPAddress.ShowDialog
         If d_result = Windows.Forms.DialogResult.OK Then
             ' Only an OK result copies the value back; any other close leaves the shown address
             ' unchanged.
-            lbl_HardCodeIP_Address.Text = c.GetSet_IP_Address
+            lbl_HardCodeIP_Address.Text = frm_InputIPAddress.GetSet_IP_Address
         End If
-        c.Dispose()
+        frm_InputIPAddress.Dispose()
     End Sub
 
     Private Sub cmd_ChangeMask_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_ChangeMask.Click
-        Dim c As New Input_IP_Address
-        c.GetSet_IP_Address = lbl_HardCodedIP_Mask.Text
-        c.Text = "Input Hard Coded IP Mask"
-        Dim d_result As DialogResult = c.ShowDialog
+        Dim frm_InputIPAddress As New Input_IP_Address
+        frm_InputIPAddress.GetSet_IP_Address = lbl_HardCodedIP_Mask.Text
+        frm_InputIPAddress.Text = "Input Hard Coded IP Mask"
+        Dim d_result As DialogResult = frm_InputIPAddress.ShowDialog
         If d_result = Windows.Forms.DialogResult.OK Then
-            lbl_HardCodedIP_Mask.Text = c.GetSet_IP_Address
+            lbl_HardCodedIP_Mask.Text = frm_InputIPAddress.GetSet_IP_Address
         End If
-        c.Dispose()
+        frm_InputIPAddress.Dispose()
     End Sub
 End Class

@@ -263,7 +263,7 @@ Public Class SchedEvent
         ShowOutputTypeDialog(2)
     End Sub
 
-    Private Sub Saturday_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sunday.Click, Monday.Click, Tuesday.Click, Wednesday.Click, Thursday.Click, Friday.Click, Saturday.Click
+    Private Sub Day_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sunday.Click, Monday.Click, Tuesday.Click, Wednesday.Click, Thursday.Click, Friday.Click, Saturday.Click
         ShowOutputTypeDialog(3)
     End Sub
 

@@ -266,10 +266,10 @@ Public Class TimeAndLocation
 
     Private Sub TimeAndLocation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim dateNow As New DateTime(1800, 1, 1)
+        Dim dateDefault As New DateTime(1800, 1, 1)
 
-        SystemTime.Value = dateNow
-        SystemDate.Value = dateNow
+        SystemTime.Value = dateDefault
+        SystemDate.Value = dateDefault
 
     End Sub
 End Class

@@ -16,9 +16,9 @@ Public Class TimeAndLocationSettings
 
     Private Sub TimeAndLocationSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Import data of town names and country longitude latitude from citys.txt
-        Dim town As String = My.Resources.My_World_Citys
+        Dim TownList As String = My.Resources.My_World_Citys
 
-        Dim arr As String() = town.Split(vbCr)
+        Dim arr As String() = TownList.Split(vbCr)
 
         cb_Country.Items.Clear()
         cb_Town.Items.Clear()
