@@ -51,7 +51,6 @@ Public Class SettingsMenuTests
         Settings.Save()
         Settings.Reload()
         Assert.Equal("10.1.2.3", Settings.IP_Address)
-        ' A default that was only read must be saved as it is, not as empty.
         ' A default that was only read must be saved as it is, not as empty: the file just saved
         ' (the newest user.config) is removed so that IP_Address falls back to its default.
         Dim SettingsFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
